@@ -142,6 +142,11 @@ Public Class Dialog1
     Private bFormDragging As Boolean = False
     Private oPointClicked As Point
 
+    Private Sub Panel1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        bFormDragging = True
+        oPointClicked = New Point(e.X, e.Y)
+    End Sub
+
     Private Sub Panel1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseMove
         If bFormDragging Then
             ' Example: clicked at X = 10 and the cursor now at X = 15 moves the form 5 pixels
