@@ -1,47 +1,49 @@
 -- Schema and first rows of the bundled database (My.Resources.stock), which SplashScreen1
 -- copies to the user's documents on first start. Rebuild it with:
 --   rm -f stock.db && sqlite3 stock.db < stock.sql
+-- Numbers are declared DOUBLE, which SQLite stores as REAL: Mono.Data.Sqlite reads a column
+-- declared REAL as Single, which would lose the cents of larger sums.
 CREATE TABLE Account (
     username TEXT,
     password TEXT,
     beizhu TEXT,
     picurl TEXT,
-    zzj REAL,
-    cszj REAL,
-    kyzj REAL,
-    sz REAL,
-    jyts REAL,
-    sxfbl REAL
+    zzj DOUBLE,
+    cszj DOUBLE,
+    kyzj DOUBLE,
+    sz DOUBLE,
+    jyts DOUBLE,
+    sxfbl DOUBLE
 );
 
 CREATE TABLE System (
-    MA_N1 REAL,
-    MA_N2 REAL,
-    MA_N3 REAL,
-    VOL_N1 REAL,
-    VOL_N2 REAL,
-    MACD_N1 REAL,
-    MACD_N2 REAL,
-    MACD_N3 REAL
+    MA_N1 DOUBLE,
+    MA_N2 DOUBLE,
+    MA_N3 DOUBLE,
+    VOL_N1 DOUBLE,
+    VOL_N2 DOUBLE,
+    MACD_N1 DOUBLE,
+    MACD_N2 DOUBLE,
+    MACD_N3 DOUBLE
 );
 
 CREATE TABLE TradeLog (
     stockid TEXT,
     username TEXT,
     B_date TEXT,
-    B_price REAL,
+    B_price DOUBLE,
     S_date TEXT,
-    S_price REAL,
-    T_size REAL,
-    T_gain REAL,
-    T_maxgain REAL,
-    T_mingain REAL,
-    T_timelong REAL,
-    B_fees REAL,
-    B_guohu REAL,
-    S_fees REAL,
-    S_guohu REAL,
-    S_yinhua REAL,
+    S_price DOUBLE,
+    T_size DOUBLE,
+    T_gain DOUBLE,
+    T_maxgain DOUBLE,
+    T_mingain DOUBLE,
+    T_timelong DOUBLE,
+    B_fees DOUBLE,
+    B_guohu DOUBLE,
+    S_fees DOUBLE,
+    S_guohu DOUBLE,
+    S_yinhua DOUBLE,
     fupandate TEXT DEFAULT (datetime('now','localtime'))
 );
 
@@ -49,11 +51,11 @@ CREATE TABLE EveryDayHistory (
     username TEXT,
     stockid TEXT,
     stockdate TEXT,
-    stocklastclose REAL,
-    stockclose REAL,
-    stockhigh REAL,
-    stocklow REAL,
-    zhangfu REAL
+    stocklastclose DOUBLE,
+    stockclose DOUBLE,
+    stockhigh DOUBLE,
+    stocklow DOUBLE,
+    zhangfu DOUBLE
 );
 
 CREATE TABLE Notes (
