@@ -98,6 +98,16 @@ Namespace Global.StockControlLibrary
             Next
         End Sub
 
+        ''' <summary>
+        ''' Colours of the title and of the first, second and third lines. Under Mono the VOL
+        ''' chart's designer colour (ActiveCaptionText) is white, so a light background takes darker
+        ''' lines.
+        ''' </summary>
+        Protected Function LineColors() As Color()
+            If Me.BackColor.GetBrightness() > 0.5F Then Return New Color() {Color.Gray, Color.Black, Color.Blue, Color.Magenta}
+            Return New Color() {Color.Silver, Color.White, Color.Yellow, Color.Magenta}
+        End Function
+
         Protected Shared Function Rising(ByVal bar As KLinfo) As Boolean
             Return bar.ClosePrice >= bar.OpenPrice
         End Function
@@ -137,13 +147,13 @@ Namespace Global.StockControlLibrary
                     g.FillRectangle(brush, X(i) - body / 2, top, body, Math.Max(1, Y(Math.Min(k.OpenPrice, k.ClosePrice)) - top))
                 End Using
             Next
-            DrawSeries(g, Color.White, Function(k) k.MA1, MA_N1)
-            DrawSeries(g, Color.Yellow, Function(k) k.MA2, MA_N2)
-            DrawSeries(g, Color.Magenta, Function(k) k.MA3, MA_N3)
+            Dim colors As Color() = LineColors()
+            DrawSeries(g, colors(1), Function(k) k.MA1, MA_N1)
+            DrawSeries(g, colors(2), Function(k) k.MA2, MA_N2)
+            DrawSeries(g, colors(3), Function(k) k.MA3, MA_N3)
 
             Dim last As KLinfo = bars(bars.Count - 1)
-            DrawTitle(g, New String() {CStr(StockName), "MA" & MA_N1 & ":" & last.MA1.ToString("0.00"), "MA" & MA_N2 & ":" & last.MA2.ToString("0.00"), "MA" & MA_N3 & ":" & last.MA3.ToString("0.00")},
-                      New Color() {Color.Silver, Color.White, Color.Yellow, Color.Magenta})
+            DrawTitle(g, New String() {CStr(StockName), "MA" & MA_N1 & ":" & last.MA1.ToString("0.00"), "MA" & MA_N2 & ":" & last.MA2.ToString("0.00"), "MA" & MA_N3 & ":" & last.MA3.ToString("0.00")}, colors)
         End Sub
     End Class
 
@@ -174,12 +184,12 @@ Namespace Global.StockControlLibrary
                     g.FillRectangle(brush, X(i) - body / 2, top, body, Math.Max(1, Y(0) - top))
                 End Using
             Next
-            DrawSeries(g, Color.White, Function(k) k.VOLMA1, VOL_N1)
-            DrawSeries(g, Color.Yellow, Function(k) k.VOLMA2, VOL_N2)
+            Dim colors As Color() = LineColors()
+            DrawSeries(g, colors(1), Function(k) k.VOLMA1, VOL_N1)
+            DrawSeries(g, colors(2), Function(k) k.VOLMA2, VOL_N2)
 
             Dim last As KLinfo = bars(bars.Count - 1)
-            DrawTitle(g, New String() {"VOL:" & last.Vol.ToString("0"), "VOLMA" & VOL_N1 & ":" & last.VOLMA1.ToString("0"), "VOLMA" & VOL_N2 & ":" & last.VOLMA2.ToString("0")},
-                      New Color() {Color.Silver, Color.White, Color.Yellow})
+            DrawTitle(g, New String() {"VOL:" & last.Vol.ToString("0"), "VOLMA" & VOL_N1 & ":" & last.VOLMA1.ToString("0"), "VOLMA" & VOL_N2 & ":" & last.VOLMA2.ToString("0")}, colors)
         End Sub
     End Class
 
@@ -213,12 +223,13 @@ Namespace Global.StockControlLibrary
                     g.DrawLine(pen, X(i), Y(0), X(i), Y(bars(i).MacdValue))
                 End Using
             Next
-            DrawSeries(g, Color.White, Function(k) k.DifValue)
-            DrawSeries(g, Color.Yellow, Function(k) k.DeaValue)
+            Dim colors As Color() = LineColors()
+            DrawSeries(g, colors(1), Function(k) k.DifValue)
+            DrawSeries(g, colors(2), Function(k) k.DeaValue)
 
             Dim last As KLinfo = bars(bars.Count - 1)
             DrawTitle(g, New String() {"MACD(" & MACD_N1 & "," & MACD_N2 & "," & MACD_N3 & ")", "DIF:" & last.DifValue.ToString("0.000"), "DEA:" & last.DeaValue.ToString("0.000"), "MACD:" & last.MacdValue.ToString("0.000")},
-                      New Color() {Color.Silver, Color.White, Color.Yellow, If(last.MacdValue >= 0, Color.Red, Color.Lime)})
+                      New Color() {colors(0), colors(1), colors(2), If(last.MacdValue >= 0, Color.Red, Color.Lime)})
         End Sub
     End Class
 End Namespace
