@@ -618,7 +618,7 @@ Public Class KMAVOLMACD
 
     Private Sub LinkLabel1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         MsgBox(Main.zhuceflog)
-        If Main.zhuceflog Then
+        If Not Main.zhuceflog Then
             Dim risult As MsgBoxResult = MsgBox("只用注册版才能使用此功能,立刻购买正式版", MsgBoxStyle.YesNo, "友情提示")
             If risult = MsgBoxResult.Yes Then
                 zhuce.ShowDialog()

@@ -149,4 +149,12 @@ Public Class ReplayTests
         Dim nextReplay As KMAVOLMACD = StartReplay(PriceFile("000300", 200))
         Assert.Equal({60, 30, 5}, {nextReplay.KmaControl1.MA_N3, nextReplay.VolControl1.VOL_N2, nextReplay.MacdControl1.MACD_N3})
     End Sub
+    <Fact>
+    Public Sub InfoLinkAsksAnUnregisteredUserToRegister()
+        StartSignedIn()
+        Dim replay As KMAVOLMACD = StartReplay(PriceFile("600500", 200))
+        Dim texts As List(Of String) = Answering(Sub() Click(replay.LinkLabel1), Press(DialogResult.OK), Press(DialogResult.No))
+        Assert.Equal("只用注册版才能使用此功能,立刻购买正式版", texts.Last())
+        Assert.False(Forms.shInfo.Visible Or Forms.szInfo.Visible Or Forms.zhuce.Visible)
+    End Sub
 End Class
