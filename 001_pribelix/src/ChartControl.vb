@@ -42,6 +42,10 @@ Namespace Global.StockControlLibrary
             Return CSng(Me.Width / Kcount)
         End Function
 
+        Protected Function BodyWidth() As Single
+            Return Math.Max(1, BarWidth() * 0.7F)
+        End Function
+
         ''' <summary>
         ''' Centre of the bar at position i of the window.
         ''' </summary>
@@ -108,6 +112,17 @@ Namespace Global.StockControlLibrary
             Return New Color() {Color.Silver, Color.White, Color.Yellow, Color.Magenta}
         End Function
 
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If HasBars Then Draw(e.Graphics)
+        End Sub
+
+        ''' <summary>
+        ''' Draws the chart; called only when klinfotemp holds the bars to show.
+        ''' </summary>
+        Protected Overridable Sub Draw(ByVal g As Graphics)
+        End Sub
+
         Protected Shared Function Rising(ByVal bar As KLinfo) As Boolean
             Return bar.ClosePrice >= bar.OpenPrice
         End Function
@@ -124,10 +139,7 @@ Namespace Global.StockControlLibrary
         Public MA_N2 As Integer = 20
         Public MA_N3 As Integer = 20
 
-        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            If Not HasBars Then Return
-            Dim g As Graphics = e.Graphics
+        Protected Overrides Sub Draw(ByVal g As Graphics)
             MaxValue = Double.MinValue
             MinValue = Double.MaxValue
             Include(Function(k) k.HighPrice)
@@ -137,7 +149,7 @@ Namespace Global.StockControlLibrary
             Include(Function(k) k.MA3, MA_N3)
 
             Dim bars As List(Of KLinfo) = Me.Bars()
-            Dim body As Single = Math.Max(1, BarWidth() * 0.7F)
+            Dim body As Single = BodyWidth()
             For i As Integer = 0 To bars.Count - 1
                 Dim k As KLinfo = bars(i)
                 Dim color As Color = If(Rising(k), Color.Red, Color.Lime)
@@ -166,10 +178,7 @@ Namespace Global.StockControlLibrary
         Public VOL_N1 As Integer = 5
         Public VOL_N2 As Integer = 20
 
-        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            If Not HasBars Then Return
-            Dim g As Graphics = e.Graphics
+        Protected Overrides Sub Draw(ByVal g As Graphics)
             MaxValue = 0
             MinValue = 0
             Include(Function(k) k.Vol)
@@ -177,7 +186,7 @@ Namespace Global.StockControlLibrary
             Include(Function(k) k.VOLMA2, VOL_N2)
 
             Dim bars As List(Of KLinfo) = Me.Bars()
-            Dim body As Single = Math.Max(1, BarWidth() * 0.7F)
+            Dim body As Single = BodyWidth()
             For i As Integer = 0 To bars.Count - 1
                 Using brush As New SolidBrush(If(Rising(bars(i)), Color.Red, Color.Lime))
                     Dim top As Single = Y(bars(i).Vol)
@@ -203,10 +212,7 @@ Namespace Global.StockControlLibrary
         Public MACD_N2 As Integer = 26
         Public MACD_N3 As Integer = 9
 
-        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            If Not HasBars Then Return
-            Dim g As Graphics = e.Graphics
+        Protected Overrides Sub Draw(ByVal g As Graphics)
             MaxValue = 0
             MinValue = 0
             Include(Function(k) k.MacdValue)
