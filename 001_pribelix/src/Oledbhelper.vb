@@ -7,7 +7,7 @@ Namespace Global.DataBaseClassLibrary
     ''' </summary>
     Public Class Oledbhelper
 
-        Public Shared Function ConnectionString() As String
+        Private Shared Function ConnectionString() As String
             Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Global.pribelix.My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\pribelix\stock.db"
         End Function
 
