@@ -26,10 +26,6 @@ Namespace Global.System.Data.OleDb
             Sqlite.Open()
         End Sub
 
-        Public Sub Close()
-            Sqlite.Close()
-        End Sub
-
         Public Sub Dispose() Implements IDisposable.Dispose
             Sqlite.Dispose()
         End Sub
