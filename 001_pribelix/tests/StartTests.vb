@@ -108,4 +108,39 @@ Public Class StartTests
         Dim folder As String = Path.GetDirectoryName(GetType(Global.pribelix.HelpWeb).Assembly.Location)
         Assert.True(File.Exists(Path.Combine(folder, "editor", "help.html")))
     End Sub
+
+    <Fact>
+    Public Sub ChosenAvatarIsStoredAndLoadedAtTheNextStart()
+        StartSignedIn()
+        Dim jpg As String = Path.Combine(Path.GetTempPath(), "avatar.JPG")
+        Using picture As New Drawing.Bitmap(8, 8)
+            picture.Save(jpg, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        ' The file name is typed into the Open dialog's name box and its Open button pressed.
+        Answering(Sub() Click(Forms.Main.PictureBox5), Sub(f)
+                                                          f.Controls.OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = jpg
+                                                          CType(f.AcceptButton, Button).PerformClick()
+                                                      End Sub)
+        Assert.Equal(jpg, Query("select picurl from Account where username='test'").Rows(0)(0))
+
+        Restart(clean:=False)
+        Assert.True(WaitFor(Function() Forms.Main.Visible))
+        Assert.Equal(jpg, Forms.Main.PictureBox5.ImageLocation)
+    End Sub
+
+    <Fact>
+    Public Sub DraggingTheTopPanelMovesTheWindowUntilTheButtonIsReleased()
+        StartSignedIn()
+        Dim drag = Sub(form As Form, panel As Control)
+                       Dim left As Integer = form.Left
+                       Invoke(panel, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 5, 0))
+                       Invoke(panel, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 30, 5, 0))
+                       Assert.Equal(left + 20, form.Left)
+                       Invoke(panel, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 30, 5, 0))
+                       Invoke(panel, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 50, 5, 0))
+                       Assert.Equal(left + 20, form.Left)
+                   End Sub
+        drag(Forms.Main, Forms.Main.topPanel)
+        drag(Forms.Dialog1, Forms.Dialog1.Panel1)
+    End Sub
 End Class
