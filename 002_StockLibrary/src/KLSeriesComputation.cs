@@ -287,7 +287,10 @@ namespace StockLibrary
                 GetMinMaxPirce(i + 1, N, KLStocklist);
                 if (KLStocklist[i].KID == 1)
                 {
-                    tempRSV = (KLStocklist[i].ClosePrice - KLStocklist[i].MinPrice) / (KLStocklist[i].MaxPrice - KLStocklist[i].MinPrice) * 100;
+                    // A window without range, such as a one-price bar, leaves RSV at 0 instead of
+                    // dividing.
+                    if (KLStocklist[i].MaxPrice != KLStocklist[i].MinPrice)
+                        tempRSV = (KLStocklist[i].ClosePrice - KLStocklist[i].MinPrice) / (KLStocklist[i].MaxPrice - KLStocklist[i].MinPrice) * 100;
                     // For the first bar, K and D start equal to RSV, which makes J equal to RSV
                     // too.
                     tempK = (1 * tempRSV + 0) / 1;
@@ -296,7 +299,8 @@ namespace StockLibrary
                 }
                 else
                 {
-                    tempRSV = (KLStocklist[i].ClosePrice - KLStocklist[i].MinPrice) / (KLStocklist[i].MaxPrice - KLStocklist[i].MinPrice) * 100;
+                    if (KLStocklist[i].MaxPrice != KLStocklist[i].MinPrice)
+                        tempRSV = (KLStocklist[i].ClosePrice - KLStocklist[i].MinPrice) / (KLStocklist[i].MaxPrice - KLStocklist[i].MinPrice) * 100;
                     // K smooths RSV with weight 1/M1, and D smooths K with weight 1/M2. With M1 =
                     // 3, RSV 80 and previous K 50: (80 + 2*50) / 3 = 60.
                     tempK = (1 * tempRSV + (M1-1) * KLStocklist[i - 1].Kvalue) / M1;

@@ -86,5 +86,11 @@ public class IndicatorTests
         Assert.Equal(13, bars[3].MinPrice);
         Assert.Equal(21, bars[3].MaxPrice);
         Assert.Equal((20 - 13) / 8.0 * 100, bars[3].RSV, 10);
+
+        // A one-price first bar and a flat stretch have no range: RSV is 0, not NaN.
+        var flat = Bars(5, 5, 5);
+        flat.ForEach(b => b.HighPrice = b.LowPrice = 5);
+        KDJ.ComputationKJD(2, 3, 3, flat);
+        Assert.All(flat, b => Assert.Equal(new double[] { 0, 0, 0, 0 }, new[] { b.RSV, b.Kvalue, b.Dvalue, b.Jvalue }));
     }
 }
