@@ -5,10 +5,12 @@ Public Class changePass
         Dim tab As DataTable = DataBaseClassLibrary.Oledbhelper.ExeAll("select * from Account where username='" & Replace(Main.username, "'", "''") & "' and [password]='" & Replace(TextBox1.Text.Trim(), "'", "''") & "'")
         If tab.Rows.Count > 0 Then
             If TextBox2.Text.Trim = TextBox3.Text.Trim Then
-                Dim sql As String = "update Account set [password]='" & Replace(TextBox2.Text, "'", "''") & "' where username='" & Replace(Main.username, "'", "''") & "'"
+                Dim sql As String = "update Account set [password]='" & Replace(TextBox2.Text.Trim, "'", "''") & "' where username='" & Replace(Main.username, "'", "''") & "'"
                 DataBaseClassLibrary.Oledbhelper.ExeCUD(sql)
                 MsgBox("密码修改成功！")
                 Me.Close()
+            Else
+                MsgBox("两次输入的新密码不一致！")
             End If
         Else
             MsgBox("原密码错误！")

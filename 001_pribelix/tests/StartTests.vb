@@ -16,15 +16,16 @@ Public Class StartTests
     <Fact>
     Public Sub ChangedPasswordLeadsToTheLoginFormWhichChecksIt()
         StartSignedIn()
-        Dim changeTo = Function(old As String) CType(Sub(f As Form)
-                                                          Forms.changePass.TextBox1.Text = old
-                                                          Forms.changePass.TextBox2.Text = "abc123"
-                                                          Forms.changePass.TextBox3.Text = "abc123"
-                                                          Click(Forms.changePass.OK_Button)
-                                                      End Sub, Action(Of Form))
-        Assert.Equal({"原密码错误！"}, Answering(Sub() Click(Forms.Main.LinkLabel2), changeTo("654321")))
+        Dim changeTo = Function(old As String, confirm As String) CType(Sub(f As Form)
+                                                                             Forms.changePass.TextBox1.Text = old
+                                                                             Forms.changePass.TextBox2.Text = "abc123"
+                                                                             Forms.changePass.TextBox3.Text = confirm
+                                                                             Click(Forms.changePass.OK_Button)
+                                                                         End Sub, Action(Of Form))
+        Assert.Equal({"原密码错误！"}, Answering(Sub() Click(Forms.Main.LinkLabel2), changeTo("654321", "abc123")))
+        Assert.Equal({"两次输入的新密码不一致！"}, Answering(Sub() Click(Forms.Main.LinkLabel2), changeTo("111111", "abc124")))
         Assert.Equal("111111", Query("select [password] from Account").Rows(0)(0))
-        Assert.Equal({"密码修改成功！"}, Answering(Sub() Click(Forms.Main.LinkLabel2), changeTo("111111")))
+        Assert.Equal({"密码修改成功！"}, Answering(Sub() Click(Forms.Main.LinkLabel2), changeTo("111111", "abc123")))
         Assert.Equal("abc123", Query("select [password] from Account").Rows(0)(0))
 
         Restart(clean:=False)
