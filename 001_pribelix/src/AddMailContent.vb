@@ -33,11 +33,10 @@ Public Class AddMailContent
                 strContent = strContent.Remove(strContent.Length - 10)
             End If
             If strContent.EndsWith(" type=hide") Then
-                strContent = strContent.Remove(strContent.Length - 9)
+                strContent = strContent.Remove(strContent.Length - 10)
             End If
-            ' Single quotes are doubled so each value stays inside its SQL literal. The title also
-            ' doubles double quotes.
-            Dim sql As String = "insert into Notes(title,context,username) values('" + Me.TextBox1.Text.Replace("""", """""").Replace("'", "''") + "','" + strContent.Replace("'", "''") + "','" + Replace(Main.username, "'", "''") + "')"
+            ' Single quotes are doubled so each value stays inside its SQL literal.
+            Dim sql As String = "insert into Notes(title,context,username) values('" + Me.TextBox1.Text.Replace("'", "''") + "','" + strContent.Replace("'", "''") + "','" + Replace(Main.username, "'", "''") + "')"
             DataBaseClassLibrary.Oledbhelper.ExeCUD(sql)
             MsgBox("添加成功")
             ' Refreshes the notes list by reusing the main control's button handler.

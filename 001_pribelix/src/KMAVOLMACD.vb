@@ -143,8 +143,9 @@ Public Class KMAVOLMACD
                 End If
             Next
             Me.totolCount = linecount
-            ' With fewer than 80 rows the form closes and the main window is shown again.
-            If (totolCount < 80) Then
+            ' With fewer rows than the window is wide, the form closes and the main window is shown
+            ' again.
+            If (totolCount < Kcount) Then
                 MsgBox("该股票的数据过少，不适合复盘操作，请换只股票！")
                 Main.Show()
                 Me.Close()
@@ -269,7 +270,7 @@ Public Class KMAVOLMACD
                     Oledbhelper.ExeCUD(noticesql)
 
                     ' The holding time counts bars, not calendar days.
-                    ThisToolStripStatusLabel4.Text = "当前持仓：" + Me.tradetemp(t_index).T_size.ToString + "市值：" + (Me.tradetemp(t_index).B_price * Me.tradetemp(t_index).T_size).ToString + " 收益：" + gain.ToString() + " 收益率" + gainper.ToString + "%  本次持仓时间：" + (Me.klinfotemp(index + Kcount - 1).KID - Me.tradetemp(t_index).B_KID).ToString()
+                    ThisToolStripStatusLabel4.Text = "当前持仓：" + Me.tradetemp(t_index).T_size.ToString + "市值：" + (klinfotemp(index + Kcount - 1).ClosePrice * Me.tradetemp(t_index).T_size).ToString + " 收益：" + gain.ToString() + " 收益率" + gainper.ToString + "%  本次持仓时间：" + (Me.klinfotemp(index + Kcount - 1).KID - Me.tradetemp(t_index).B_KID).ToString()
 
                     ' max_gain and min_gain keep the best and worst paper profit seen on steps
                     ' while holding.
@@ -299,6 +300,7 @@ Public Class KMAVOLMACD
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -414,9 +416,9 @@ Public Class KMAVOLMACD
 
                     Me.tradetemp(t_index).T_gain = total
                     '最高收益率 
-                    Me.tradetemp(t_index).T_maxgain = Math.Round(((max_gain * 100.0) - ghf - fees - yhs) / pay, 2)
+                    Me.tradetemp(t_index).T_maxgain = Math.Round((max_gain - ghf - fees - yhs) * 100.0 / pay, 2)
                     '最低收益率
-                    Me.tradetemp(t_index).T_mingain = Math.Round(((min_gain * 100.0) - ghf - fees - yhs) / pay, 2)
+                    Me.tradetemp(t_index).T_mingain = Math.Round((min_gain - ghf - fees - yhs) * 100.0 / pay, 2)
                     Me.money += total
                     ' Only the net result is added here. The buy never deducted cash from kyzj, so
                     ' the balance moves by profit or loss alone. zzj is then set equal to kyzj,
@@ -438,10 +440,14 @@ Public Class KMAVOLMACD
                     ' after the sale.
                     Dim sql2 As String = "update Account set jyts=jyts+" + (tradetemp(t_index).S_KID - tradetemp(t_index).B_KID).ToString + ",zzj=" + Me.zzj.ToString + ",kyzj=" + Me.kyzj.ToString + ",sz=0 where username='" + Replace(username, "'", "''") + "'"
                     Oledbhelper.ExeCUD(sql2)
+                    jyts += tradetemp(t_index).S_KID - tradetemp(t_index).B_KID
 
-                    ' Moving to the next slot and clearing pay together re-enable buying.
+                    ' Moving to the next slot and clearing pay together re-enable buying; the next
+                    ' trade starts with no best or worst paper profit.
                     t_index += 1
                     pay = 0
+                    max_gain = 0
+                    min_gain = 0
                     Button_Buy.Enabled = True
                     Button_Sell.Enabled = False
                 End If
@@ -567,9 +573,9 @@ Public Class KMAVOLMACD
 
                 Me.tradetemp(t_index).T_gain = total
                 '最高收益率 
-                Me.tradetemp(t_index).T_maxgain = Math.Round(((max_gain * 100.0) - ghf - fees - yhs) / pay, 2)
+                Me.tradetemp(t_index).T_maxgain = Math.Round((max_gain - ghf - fees - yhs) * 100.0 / pay, 2)
                 '最低收益率
-                Me.tradetemp(t_index).T_mingain = Math.Round(((min_gain * 100.0) - ghf - fees - yhs) / pay, 2)
+                Me.tradetemp(t_index).T_mingain = Math.Round((min_gain - ghf - fees - yhs) * 100.0 / pay, 2)
 
                 Me.money += total
                 Me.kyzj += total

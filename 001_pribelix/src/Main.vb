@@ -106,6 +106,7 @@ Public Class Main
                 UserControl_history1.ComboBox1.Items.Add(dt.Rows(i)(0).ToString)
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

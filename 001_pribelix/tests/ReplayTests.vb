@@ -23,6 +23,16 @@ Public Class ReplayTests
         Return replay.klinfotemp(replay.index + replay.Kcount - 1)
     End Function
 
+    ''' <summary>
+    ''' The best return of a trade on rising closes, where the best paper profit is the one at the
+    ''' sale: that profit less the sale's charges, in percent of the outlay.
+    ''' </summary>
+    Private Shared Function BestPercent(ByVal trade As DataRow) As Double
+        Dim v = Function(name As String) CDbl(trade(name))
+        Dim best As Double = Math.Round(v("S_price") * v("T_size") - v("B_price") * v("T_size") - v("B_fees") - v("B_guohu"), 2)
+        Return Math.Round((best - v("S_guohu") - v("S_fees") - v("S_yinhua")) * 100 / (Math.Round(v("B_price") * v("T_size"), 2) + v("B_fees") + v("B_guohu")), 2)
+    End Function
+
     <Fact>
     Public Sub ReplayTabOpensTheWindowWithItsChartsAtTheLastBarOfTheWindow()
         StartSignedIn()
@@ -74,17 +84,26 @@ Public Class ReplayTests
 
         Dim trade As DataRow = Query("select * from TradeLog").Rows.Cast(Of DataRow)().Single()
         Assert.Equal({"600100", "test", bought, sold, 500.0, 3.0, 0.3}, {trade("stockid"), trade("username"), trade("B_price"), trade("S_price"), trade("T_size"), trade("T_timelong"), trade("B_guohu")})
+        Assert.Equal(BestPercent(trade), CDbl(trade("T_maxgain")), 2)
         Dim account As DataRow = Query("select zzj,kyzj,jyts from Account").Rows(0)
         Assert.Equal(Math.Round(100000 + CDbl(trade("T_gain")), 2), Math.Round(CDbl(account("zzj")), 2))
         Assert.Equal(account("zzj"), account("kyzj"))
         Assert.Equal(3.0, account("jyts"))
 
+        ' A second trade starts from no best or worst profit of its own.
+        Answering(Sub() Click(replay.Button_Buy))
+        Click(replay.Button_next)
+        Answering(Sub() Click(replay.Button_Sell))
+        Dim second As DataRow = Query("select * from TradeLog where T_timelong=1").Rows.Cast(Of DataRow)().Single()
+        Assert.Equal(BestPercent(second), CDbl(second("T_maxgain")), 2)
+        account = Query("select zzj from Account").Rows(0)
+
         replay.Close()
         Assert.True(Forms.Main.Visible)
         Forms.Main.UserControl_BaseInfor1.RefalshInfo()
         Assert.Equal(CStr(account("zzj")), Forms.Main.UserControl_BaseInfor1.Label_zzj.Text)
-        Assert.Equal("3", Forms.Main.UserControl_BaseInfor1.Label_jyts.Text)
-        Assert.Equal("今日复盘交易次数:1", Forms.Main.UserControl_BaseInfor1.Label_B1.Text)
+        Assert.Equal("4", Forms.Main.UserControl_BaseInfor1.Label_jyts.Text)
+        Assert.Equal("今日复盘交易次数:2", Forms.Main.UserControl_BaseInfor1.Label_B1.Text)
         Assert.Equal("最长持仓天数：3", Forms.Main.UserControl_BaseInfor1.Label_A5.Text)
     End Sub
 
@@ -106,10 +125,12 @@ Public Class ReplayTests
     <Fact>
     Public Sub ShortFileIsRefusedAndANonNumericShareCountBuysNothing()
         StartSignedIn()
-        Dim refused As List(Of String) = Answering(Sub() StartReplay(PriceFile("000200", 79)))
-        Assert.Equal({"该股票的数据过少，不适合复盘操作，请换只股票！"}, refused)
-        Assert.True(Forms.Main.Visible)
-        Assert.Empty(Application.OpenForms.OfType(Of KMAVOLMACD)())
+        For Each rows As Integer In {79, 119}
+            Dim refused As List(Of String) = Answering(Sub() StartReplay(PriceFile("000200", rows)))
+            Assert.Equal({"该股票的数据过少，不适合复盘操作，请换只股票！"}, refused)
+            Assert.True(Forms.Main.Visible)
+            Assert.Empty(Application.OpenForms.OfType(Of KMAVOLMACD)())
+        Next
 
         Dim replay As KMAVOLMACD = StartReplay(PriceFile("000200", 200))
         replay.ComboBox1.Text = "abc"
