@@ -4,8 +4,8 @@
 # the registry start clean. Ends with a line "N passed, N failed".
 set -u
 cd "$(dirname "$0")"
-dotnet build 002_StockLibrary/tests/StockLibrary.Tests.csproj -nologo -v q || exit 1
-dotnet build 001_pribelix/tests/pribelix.Tests.vbproj -nologo -v q || exit 1
+dotnet build StockLibrary/tests/StockLibrary.Tests.csproj -nologo -v q || exit 1
+dotnet build pribelix/tests/pribelix.Tests.vbproj -nologo -v q || exit 1
 
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: *//')
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
@@ -13,8 +13,8 @@ home=$(mktemp -d)
 display=()
 [ -n "${DISPLAY:-}" ] || display=(xvfb-run -a -s "-screen 0 1280x1024x24")
 HOME="$home" MONO_IOMAP=all "${display[@]}" mono "$runner" \
-  002_StockLibrary/tests/bin/Debug/net48/StockLibrary.Tests.dll \
-  001_pribelix/tests/bin/Debug/net48/pribelix.Tests.dll \
+  StockLibrary/tests/bin/Debug/net48/StockLibrary.Tests.dll \
+  pribelix/tests/bin/Debug/net48/pribelix.Tests.dll \
   -noshadow -parallel none 2>&1 | tee "$home/out.txt"
 status=${PIPESTATUS[0]}
 
