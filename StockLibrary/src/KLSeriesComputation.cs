@@ -125,14 +125,13 @@ namespace StockLibrary
     public class VOLMA
     {
         /// <summary>
-        /// Volume moving averages over N1 and N2 bars. Bars before a full window get VOLMA set to
-        /// 0. The variable tempValue3 is not read.
+        /// Volume moving averages over N1 and N2 bars. Bars before a full window get VOLMA set
+        /// to 0.
         /// </summary>
         public static List<KLinfo> ComputationVOLMA(Int32 N1, Int32 N2, List<KLinfo> KLStocklist)
         {
             double tempValue1 = 0;
             double tempValue2 = 0;
-            double tempValue3 = 0;
 
             for (int i = 0; i < KLStocklist.Count; i++)
             {
@@ -275,7 +274,7 @@ namespace StockLibrary
     public class KDJ
     {
 
-        public static List<KLinfo> ComputationKJD(int N, int M1, int M2, List<KLinfo> KLStocklist)
+        public static List<KLinfo> ComputationKDJ(int N, int M1, int M2, List<KLinfo> KLStocklist)
         {
             for (int i = 0; i < KLStocklist.Count; i++ )
             {
@@ -284,7 +283,7 @@ namespace StockLibrary
                 double tempD = 0;
                 double tempJ = 0;
                 // Must run before the RSV line because it fills MinPrice and MaxPrice on this bar.
-                GetMinMaxPirce(i + 1, N, KLStocklist);
+                GetMinMaxPrice(i + 1, N, KLStocklist);
                 if (KLStocklist[i].KID == 1)
                 {
                     // A window without range, such as a one-price bar, leaves RSV at 0 instead of
@@ -335,7 +334,7 @@ namespace StockLibrary
         /// Stores the lowest low and highest high of the N-bar window ending at bar Index on that
         /// bar. An empty window leaves both fields unchanged.
         /// </summary>
-        public static void GetMinMaxPirce(int Index, int N, List<KLinfo> KLStocklist)
+        public static void GetMinMaxPrice(int Index, int N, List<KLinfo> KLStocklist)
         {
             // Selects bars whose KID lies in (Index - N, Index], i.e. the last N bars ending at
             // this one, clipped at KID 1. With Index = 20 and N = 9 this is KIDs 12..20; with

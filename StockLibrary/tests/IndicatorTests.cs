@@ -69,7 +69,7 @@ public class IndicatorTests
         bars[1].HighPrice = 12;
         bars[2].HighPrice = 14;
         bars[3].LowPrice = 19.9;
-        KDJ.ComputationKJD(2, 3, 3, bars);
+        KDJ.ComputationKDJ(2, 3, 3, bars);
         // First bar: the window is the bar alone, high 11 and low 9, and K, D and J start at RSV.
         Assert.Equal(50, bars[0].RSV, 10);
         Assert.Equal(new double[] { 50, 50, 50 }, new[] { bars[0].Kvalue, bars[0].Dvalue, bars[0].Jvalue });
@@ -90,7 +90,7 @@ public class IndicatorTests
         // A one-price first bar and a flat stretch have no range: RSV is 0, not NaN.
         var flat = Bars(5, 5, 5);
         flat.ForEach(b => b.HighPrice = b.LowPrice = 5);
-        KDJ.ComputationKJD(2, 3, 3, flat);
+        KDJ.ComputationKDJ(2, 3, 3, flat);
         Assert.All(flat, b => Assert.Equal(new double[] { 0, 0, 0, 0 }, new[] { b.RSV, b.Kvalue, b.Dvalue, b.Jvalue }));
     }
 }
