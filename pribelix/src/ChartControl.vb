@@ -9,7 +9,7 @@ Namespace Global.StockControlLibrary
         Inherits UserControl
 
         Public klinfotemp As List(Of KLinfo)
-        Public totolCount As Integer = 0
+        Public totalCount As Integer = 0
         Public index As Integer = 0
         Public Kcount As Integer = 120
 

@@ -7,7 +7,7 @@ Imports DataBaseClassLibrary
 ''' </summary>
 Public Class KMAVOLMACD
     Public klinfotemp As New List(Of KLinfo)
-    Public totolCount As Integer = 0
+    Public totalCount As Integer = 0
     Public index As Integer = 0
     ''' <summary>
     ''' Number of bars drawn at once; the day shown is always at index + Kcount - 1.
@@ -97,11 +97,11 @@ Public Class KMAVOLMACD
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs)
         OpenFileDialog1.Filter = "*.TXT|*.TXT"
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ReflashData(OpenFileDialog1.FileName)
+            RefreshData(OpenFileDialog1.FileName)
         End If
     End Sub
 
-    Public Sub ReflashData(url As String)
+    Public Sub RefreshData(url As String)
         Try
             Dim linecount As Integer = 0
             Dim str As String() = System.IO.File.ReadAllLines(url, System.Text.Encoding.GetEncoding("GB2312"))
@@ -142,10 +142,10 @@ Public Class KMAVOLMACD
                     End If
                 End If
             Next
-            Me.totolCount = linecount
+            Me.totalCount = linecount
             ' With fewer rows than the window is wide, the form closes and the main window is shown
             ' again.
-            If (totolCount < Kcount) Then
+            If (totalCount < Kcount) Then
                 MsgBox("该股票的数据过少，不适合复盘操作，请换只股票！")
                 Main.Show()
                 Me.Close()
@@ -155,17 +155,17 @@ Public Class KMAVOLMACD
             ' share the final list.
             klinfotemp = MA.ComputationMA(MA_N1, MA_N2, MA_N3, klinfotemp)
             KmaControl1.klinfotemp = klinfotemp
-            KmaControl1.totolCount = Me.totolCount
+            KmaControl1.totalCount = Me.totalCount
             KmaControl1.Refresh()
 
             klinfotemp = VOLMA.ComputationVOLMA(VOL_N1, VOL_N2, klinfotemp)
             VolControl1.klinfotemp = klinfotemp
-            VolControl1.totolCount = Me.totolCount
+            VolControl1.totalCount = Me.totalCount
             VolControl1.Refresh()
 
             klinfotemp = MACD.ComputationMACD2(MACD_N1, MACD_N2, MACD_N3, klinfotemp)
             MacdControl1.klinfotemp = klinfotemp
-            MacdControl1.totolCount = Me.totolCount
+            MacdControl1.totalCount = Me.totalCount
             MacdControl1.Refresh()
 
             If (isHideDate) Then
@@ -202,14 +202,14 @@ Public Class KMAVOLMACD
             Me.Label7.ForeColor = mycolor
             Me.Label8.ForeColor = mycolor
 
-            Me.Label_jindu.Text = "0/" + CStr(totolCount)
+            Me.Label_jindu.Text = "0/" + CStr(totalCount)
 
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
     End Sub
 
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button_next.Click
+    Private Sub Button_next_Click(sender As System.Object, e As System.EventArgs) Handles Button_next.Click
         Try
             ' The start-position controls are hidden on the first step, so the start can only be
             ' chosen before stepping begins.
@@ -217,7 +217,7 @@ Public Class KMAVOLMACD
             Me.TrackBar1.Hide()
             Me.Label_jindu.Hide()
             ' Stepping stops once the window's last bar is the last row read.
-            If index + Kcount < totolCount Then
+            If index + Kcount < totalCount Then
                 index += 1
                 KmaControl1.index = index
                 KmaControl1.Refresh()
@@ -258,7 +258,7 @@ Public Class KMAVOLMACD
                     ' Paper profit at today's close after buy-side charges. For 500 shares bought
                     ' at 10.00 with 7.80 in charges, a close of 10.40 gives 192.20, which is 3.84
                     ' percent of the 5000 purchase value.
-                    Dim gain As Double = Math.Round(klinfotemp(index + Kcount - 1).ClosePrice * Me.tradetemp(t_index).T_size - Me.tradetemp(t_index).B_price * Me.tradetemp(t_index).T_size - Me.tradetemp(t_index).B_fees - Me.tradetemp(t_index).B_gouhu, 2)
+                    Dim gain As Double = Math.Round(klinfotemp(index + Kcount - 1).ClosePrice * Me.tradetemp(t_index).T_size - Me.tradetemp(t_index).B_price * Me.tradetemp(t_index).T_size - Me.tradetemp(t_index).B_fees - Me.tradetemp(t_index).B_guohu, 2)
                     Dim gainper As Double = Math.Round(gain * 100 / (Me.tradetemp(t_index).B_price * Me.tradetemp(t_index).T_size), 2)
 
                     ' One row is written per step while a position is open. zhangfu is stored as a
@@ -307,7 +307,7 @@ Public Class KMAVOLMACD
     Dim pay As Double = 0
     Dim money As Double = 0
 
-    Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button_Buy.Click
+    Private Sub Button_Buy_Click(sender As System.Object, e As System.EventArgs) Handles Button_Buy.Click
         Try
             ' pay stays zero while no position is open. A confirmed buy sets it to the total
             ' outlay, and a confirmed sell or closing the form sets it back to zero.
@@ -321,14 +321,14 @@ Public Class KMAVOLMACD
                 ' with sxfbl 15 the fee is 7.50. Any fee below 5.00 is raised to 5.00.
                 Dim fees As Double = Math.Round(gain * Me.sxfbl * 0.0001, 2)  '手续费
                 If (fees < 5.0) Then fees = 5.0
-                Dim gouhu As Double = 0 '过户费
+                Dim guohu As Double = 0 '过户费
                 ' Only names starting with "60" or "sh" pay a transfer fee of 0.0006 per share, so
                 ' 500 shares cost 0.30. This test is case-sensitive, unlike the one behind the
                 ' info link.
                 If (Me.StockName.ToString().StartsWith("60") Or Me.StockName.ToString().StartsWith("sh")) Then
-                    gouhu = Math.Round(t_size * 0.0006, 2)
+                    guohu = Math.Round(t_size * 0.0006, 2)
                 End If
-                If (gain + fees + gouhu > Me.kyzj) Then
+                If (gain + fees + guohu > Me.kyzj) Then
                     ' Gives whole lots of 100 shares. Assigning the Double to an Integer rounds to
                     ' the nearest value rather than truncating, so the check below drops one lot
                     ' when the rounded size would cost more than kyzj.
@@ -345,10 +345,10 @@ Public Class KMAVOLMACD
                     tippstr += "买入头寸：" + CStr(t_size) + "股" + Chr(13) + Chr(10)
                     tippstr += "买入价格：" + CStr(pric) + Chr(13) + Chr(10)
                     tippstr += "手续费：" + CStr(fees) + Chr(13) + Chr(10)
-                    If (gouhu > 0) Then
-                        tippstr += ("过户费：" + CStr(gouhu) + Chr(13) + Chr(10))
+                    If (guohu > 0) Then
+                        tippstr += ("过户费：" + CStr(guohu) + Chr(13) + Chr(10))
                     End If
-                    tippstr += "需要资金：" + CStr(gain + fees + gouhu) + Chr(13) + Chr(10)
+                    tippstr += "需要资金：" + CStr(gain + fees + guohu) + Chr(13) + Chr(10)
                     Dim risult As MsgBoxResult = MsgBox(tippstr + Chr(13) + Chr(10) + "是否确定购买？", MsgBoxStyle.OkCancel, "提示")
                     If risult = MsgBoxResult.Ok Then
                         ' The open trade lives in slot t_index until it is sold. The slot index
@@ -358,8 +358,8 @@ Public Class KMAVOLMACD
                         tradetemp(t_index).B_date = Me.klinfotemp(index + Kcount - 1).date
                         tradetemp(t_index).B_KID = Me.klinfotemp(index + Kcount - 1).KID
                         tradetemp(t_index).B_fees = fees
-                        tradetemp(t_index).B_gouhu = gouhu
-                        pay = gain + fees + gouhu
+                        tradetemp(t_index).B_guohu = guohu
+                        pay = gain + fees + guohu
                         Button_Buy.Enabled = False
                         Button_Sell.Enabled = True
                     End If
@@ -373,18 +373,18 @@ Public Class KMAVOLMACD
         End Try
     End Sub
 
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button_Sell.Click
+    Private Sub Button_Sell_Click(sender As System.Object, e As System.EventArgs) Handles Button_Sell.Click
         Try
             If pay = 0 Then
                 MsgBox("持仓为空，无法卖出")
             Else
                 Dim gain As Double = Math.Round(Me.klinfotemp(index + Kcount - 1).ClosePrice * Me.tradetemp(t_index).T_size)
-                Dim cost = Me.tradetemp(t_index).B_price * Me.tradetemp(t_index).T_size + Me.tradetemp(t_index).B_fees + Me.tradetemp(t_index).B_gouhu
+                Dim cost = Me.tradetemp(t_index).B_price * Me.tradetemp(t_index).T_size + Me.tradetemp(t_index).B_fees + Me.tradetemp(t_index).B_guohu
                 Dim fees As Double = gain * 0.0001 * Me.sxfbl '手续费s
                 If (fees < 5.0) Then
                     fees = 5.0
                 End If
-                Dim ghf As Double = Me.tradetemp(t_index).B_gouhu
+                Dim ghf As Double = Me.tradetemp(t_index).B_guohu
                 Dim yhs As Double = Math.Round(gain * 0.001, 2) '印花税
 
                 ' Net result of one round trip. Example: bought 500 at 10.00 with fees 7.50 and
@@ -411,7 +411,7 @@ Public Class KMAVOLMACD
                     Me.tradetemp(t_index).S_price = Me.klinfotemp(index + Kcount - 1).ClosePrice
                     Me.tradetemp(t_index).S_KID = Me.klinfotemp(index + Kcount - 1).KID
                     Me.tradetemp(t_index).S_fees = fees
-                    Me.tradetemp(t_index).S_gouhu = ghf
+                    Me.tradetemp(t_index).S_guohu = ghf
                     Me.tradetemp(t_index).S_yinhua = yhs
 
                     Me.tradetemp(t_index).T_gain = total
@@ -433,7 +433,7 @@ Public Class KMAVOLMACD
 
                     sql &= "," & Me.tradetemp(t_index).T_gain & "," & Me.tradetemp(t_index).T_maxgain & "," & Me.tradetemp(t_index).T_mingain & "," & (tradetemp(t_index).S_KID - tradetemp(t_index).B_KID).ToString
 
-                    sql &= "," & Me.tradetemp(t_index).B_fees & "," & Me.tradetemp(t_index).B_gouhu & "," & Me.tradetemp(t_index).S_fees & "," & Me.tradetemp(t_index).S_gouhu & "," & Me.tradetemp(t_index).S_yinhua & ")"
+                    sql &= "," & Me.tradetemp(t_index).B_fees & "," & Me.tradetemp(t_index).B_guohu & "," & Me.tradetemp(t_index).S_fees & "," & Me.tradetemp(t_index).S_guohu & "," & Me.tradetemp(t_index).S_yinhua & ")"
                     Oledbhelper.ExeCUD(sql)
 
                     ' jyts grows by the number of bars held. sz is cleared because nothing is held
@@ -472,7 +472,7 @@ Public Class KMAVOLMACD
                 MacdControl1.MACD_N2 = MACD_N2
                 MacdControl1.MACD_N3 = MACD_N3
                 MacdControl1.klinfotemp = klinfotemp
-                MacdControl1.totolCount = totolCount
+                MacdControl1.totalCount = totalCount
                 MacdControl1.Refresh()
                 ' Reached only when all three boxes converted to numbers, since non-numeric text
                 ' throws earlier and skips the save.
@@ -494,7 +494,7 @@ Public Class KMAVOLMACD
                 KmaControl1.MA_N2 = MA_N2
                 KmaControl1.MA_N3 = MA_N3
                 KmaControl1.klinfotemp = klinfotemp
-                KmaControl1.totolCount = totolCount
+                KmaControl1.totalCount = totalCount
                 KmaControl1.Refresh()
                 Oledbhelper.ExeCUD("update System set MA_N1=" + Me.MA_N1.ToString + ", MA_N2=" + Me.MA_N2.ToString + ", MA_N3=" + Me.MA_N3.ToString)
             End If
@@ -513,7 +513,7 @@ Public Class KMAVOLMACD
                 VolControl1.VOL_N1 = VOL_N1
                 VolControl1.VOL_N2 = VOL_N2
                 VolControl1.klinfotemp = klinfotemp
-                VolControl1.totolCount = totolCount
+                VolControl1.totalCount = totalCount
                 VolControl1.Refresh()
                 Oledbhelper.ExeCUD("update System set VOL_N1=" + Me.VOL_N1.ToString + ", VOL_N2=" + Me.VOL_N2.ToString)
             End If
@@ -541,12 +541,12 @@ Public Class KMAVOLMACD
                 Main.Show()
             Else
                 Dim gain As Double = Math.Round(Me.klinfotemp(index + Kcount - 1).ClosePrice * Me.tradetemp(t_index).T_size)
-                Dim cost = Me.tradetemp(t_index).B_price * Me.tradetemp(t_index).T_size + Me.tradetemp(t_index).B_fees + Me.tradetemp(t_index).B_gouhu
+                Dim cost = Me.tradetemp(t_index).B_price * Me.tradetemp(t_index).T_size + Me.tradetemp(t_index).B_fees + Me.tradetemp(t_index).B_guohu
                 Dim fees As Double = gain * 0.0001 * Me.sxfbl '手续费s
                 If (fees < 5.0) Then
                     fees = 5.0
                 End If
-                Dim ghf As Double = Me.tradetemp(t_index).B_gouhu
+                Dim ghf As Double = Me.tradetemp(t_index).B_guohu
                 Dim yhs As Double = Math.Round(gain * 0.001, 2) '印花税
                 Dim total As Double = Math.Round(gain - cost - fees - ghf - yhs, 2)
                 Dim ttotalper As Double = Math.Round((total * 100) / cost)
@@ -568,7 +568,7 @@ Public Class KMAVOLMACD
                 Me.tradetemp(t_index).S_KID = Me.klinfotemp(index + Kcount - 1).KID
 
                 Me.tradetemp(t_index).S_fees = fees
-                Me.tradetemp(t_index).S_gouhu = ghf
+                Me.tradetemp(t_index).S_guohu = ghf
                 Me.tradetemp(t_index).S_yinhua = yhs
 
                 Me.tradetemp(t_index).T_gain = total
@@ -584,7 +584,7 @@ Public Class KMAVOLMACD
                 Dim sql As String = "insert into TradeLog(stockid,username,B_date,B_price,S_date,S_price,T_size,T_gain,T_maxgain,T_mingain,T_timelong,B_fees,B_guohu,S_fees,S_guohu,S_yinhua) values "
                 sql &= " ('" & Replace(CStr(Me.StockName), "'", "''") & "','" & Replace(Me.username, "'", "''") & "',#" & Me.tradetemp(t_index).B_date & "#," & Me.tradetemp(t_index).B_price & ",#" & Me.tradetemp(t_index).S_date & "#," & Me.tradetemp(t_index).S_price & "," & Me.tradetemp(t_index).T_size
                 sql &= "," & Me.tradetemp(t_index).T_gain & "," & Me.tradetemp(t_index).T_maxgain & "," & Me.tradetemp(t_index).T_mingain & "," & (tradetemp(t_index).S_KID - tradetemp(t_index).B_KID).ToString
-                sql &= "," & Me.tradetemp(t_index).B_fees & "," & Me.tradetemp(t_index).B_gouhu & "," & Me.tradetemp(t_index).S_fees & "," & Me.tradetemp(t_index).S_gouhu & "," & Me.tradetemp(t_index).S_yinhua & ")"
+                sql &= "," & Me.tradetemp(t_index).B_fees & "," & Me.tradetemp(t_index).B_guohu & "," & Me.tradetemp(t_index).S_fees & "," & Me.tradetemp(t_index).S_guohu & "," & Me.tradetemp(t_index).S_yinhua & ")"
                 Oledbhelper.ExeCUD(sql)
 
                 jyts += DateDiff(DateInterval.Day, CDate(Me.tradetemp(t_index).B_date), CDate(Me.tradetemp(t_index).S_date)) - 1
@@ -608,14 +608,14 @@ Public Class KMAVOLMACD
         Try
             ' Maps the 0 to 100 slider to a start index. With 300 rows and Kcount 120, a value of
             ' 50 gives 179 × 0.5 = 89.5, which rounds to 90.
-            Me.index = (totolCount - Kcount - 1) * Me.TrackBar1.Value / 100
+            Me.index = (totalCount - Kcount - 1) * Me.TrackBar1.Value / 100
             ' Keeps at least one bar after the window so that a first step is still possible.
-            If Me.index + Kcount > totolCount - 1 Then
-                Me.index = totolCount - 1 - Kcount
+            If Me.index + Kcount > totalCount - 1 Then
+                Me.index = totalCount - 1 - Kcount
             End If
             ' Only the text changes here. The charts receive the new index on the next step, which
             ' first adds one.
-            Me.Label_jindu.Text = index.ToString + "/" + CStr(totolCount)
+            Me.Label_jindu.Text = index.ToString + "/" + CStr(totalCount)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

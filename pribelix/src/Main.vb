@@ -11,7 +11,7 @@ Public Class Main
         PictureBox1.Image = PictureBox1.ErrorImage
     End Sub
 
-    Private Sub PictureBox1_MouseLeave(ByVal sender As System.Object, ByVal e2 As System.EventArgs) Handles PictureBox1.MouseLeave
+    Private Sub PictureBox1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseLeave
         ' ErrorImage serves as the highlighted image and InitialImage as the normal one. On leave,
         ' the tab goes back to normal only if its panel is hidden, so the selected tab stays
         ' highlighted.
@@ -26,7 +26,7 @@ Public Class Main
         PictureBox2.Image = PictureBox2.ErrorImage
     End Sub
 
-    Private Sub PictureBox2_MouseLeave(ByVal sender As System.Object, ByVal e2 As System.EventArgs) Handles PictureBox2.MouseLeave
+    Private Sub PictureBox2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.MouseLeave
         If Panel2.Visible = False Then
             PictureBox2.Image = PictureBox2.InitialImage
         Else
@@ -66,12 +66,12 @@ Public Class Main
     Private Sub PictureBox6_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox6.MouseMove
         PictureBox6.Image = PictureBox6.ErrorImage
     End Sub
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e2 As System.EventArgs) Handles PictureBox1.Click
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         ' Order matters. Hide every panel, show this one, reset all tab images to normal, then
-        ' highlight this tab last so reflshAllPic does not overwrite it.
+        ' highlight this tab last so refreshAllPic does not overwrite it.
         hideAllPanel()
         Panel1.Show()
-        reflshAllPic()
+        refreshAllPic()
         PictureBox1.Image = PictureBox1.ErrorImage
         ' Fill makes the panel cover Panel_main whatever its designer location and size.
         Panel1.Dock = DockStyle.Fill
@@ -82,7 +82,7 @@ Public Class Main
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
         hideAllPanel()
         Panel2.Show()
-        reflshAllPic()
+        refreshAllPic()
         PictureBox2.Image = PictureBox2.ErrorImage
         Panel2.Dock = DockStyle.Fill
     End Sub
@@ -90,7 +90,7 @@ Public Class Main
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
         hideAllPanel()
         Panel3.Show()
-        reflshAllPic()
+        refreshAllPic()
         PictureBox3.Image = PictureBox3.ErrorImage
         Panel3.Dock = DockStyle.Fill
 
@@ -113,7 +113,7 @@ Public Class Main
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
         hideAllPanel()
         Panel4.Show()
-        reflshAllPic()
+        refreshAllPic()
         PictureBox4.Image = PictureBox4.ErrorImage
         Panel4.Dock = DockStyle.Fill
     End Sub
@@ -131,7 +131,7 @@ Public Class Main
         Panel5.Hide()
     End Sub
 
-    Private Sub reflshAllPic()
+    Private Sub refreshAllPic()
         PictureBox1.Image = PictureBox1.InitialImage
         PictureBox2.Image = PictureBox2.InitialImage
         PictureBox3.Image = PictureBox3.InitialImage
@@ -223,14 +223,13 @@ Public Class Main
     End Sub
 
     ''' <summary>
-    ''' This handles the register link, LinkLabel_zhuce, and opens zhuce without blocking. The menu
-    ''' item below opens it modally.
+    ''' Opens zhuce without blocking; the menu item below opens it modally.
     ''' </summary>
-    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel_zhuce.LinkClicked
+    Private Sub LinkLabel_zhuce_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel_zhuce.LinkClicked
         zhuce.Show()
     End Sub
 
-    Private Sub LinkLabel3_LinkClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
+    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         delDate.Show()
     End Sub
 

@@ -8,12 +8,12 @@ Public Module Tradehistory
         Public B_price As Double
         Public B_KID As Integer
         Public B_fees As Double
-        Public B_gouhu As Double
+        Public B_guohu As Double
         Public S_date As String
         Public S_price As Double
         Public S_KID As Integer
         Public S_fees As Double
-        Public S_gouhu As Double
+        Public S_guohu As Double
         Public S_yinhua As Double
         Public T_gain As Double
         Public T_maxgain As Double

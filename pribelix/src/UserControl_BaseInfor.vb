@@ -12,14 +12,14 @@ Public Class UserControl_BaseInfor
     ''' seconds.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        RefalshInfo()
+        RefreshInfo()
     End Sub
 
     ''' <summary>
     ''' Every query runs inside one Try, so a failure at any step leaves the remaining labels
     ''' showing their previous values until the next refresh.
     ''' </summary>
-    Public Sub RefalshInfo() '刷新面板的数据
+    Public Sub RefreshInfo() '刷新面板的数据
 
         Try
 
@@ -179,6 +179,6 @@ Public Class UserControl_BaseInfor
     ''' </summary>
     Private Sub UserControl_BaseInfor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '加载的时候刷新
-        RefalshInfo()
+        RefreshInfo()
     End Sub
 End Class

@@ -21,7 +21,7 @@ Public Class UserControl_fupan
         replay.isHideDate = CheckBox1.Checked
         replay.Show()
         Main.Hide()
-        replay.ReflashData(url)
+        replay.RefreshData(url)
     End Sub
 
 End Class

@@ -11,7 +11,7 @@ Public Class delDate
             Oledbhelper.ExeCUD("delete from TradeLog where username=?", Main.username)
             Oledbhelper.ExeCUD("delete from EveryDayHistory where username=?", Main.username)
             Oledbhelper.ExeCUD("update Account set zzj=cszj,kyzj=cszj,sz=0,jyts=0 where username=?", Main.username)
-            Main.UserControl_BaseInfor1.RefalshInfo()
+            Main.UserControl_BaseInfor1.RefreshInfo()
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message)

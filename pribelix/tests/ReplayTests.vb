@@ -38,7 +38,7 @@ Public Class ReplayTests
         StartSignedIn()
         Dim replay As KMAVOLMACD = StartReplay(PriceFile("600100", 260))
         Assert.False(Forms.Main.Visible)
-        Assert.Equal(260, replay.totolCount)
+        Assert.Equal(260, replay.totalCount)
         Assert.Equal("日期：" & ShownBar(replay).date, replay.Label_date.Text)
         Assert.Equal("收盘价：" & ShownBar(replay).ClosePrice, replay.Label4.Text)
         Assert.Equal("0/260", replay.Label_jindu.Text)
@@ -100,7 +100,7 @@ Public Class ReplayTests
 
         replay.Close()
         Assert.True(Forms.Main.Visible)
-        Forms.Main.UserControl_BaseInfor1.RefalshInfo()
+        Forms.Main.UserControl_BaseInfor1.RefreshInfo()
         Assert.Equal(CStr(account("zzj")), Forms.Main.UserControl_BaseInfor1.Label_zzj.Text)
         Assert.Equal("4", Forms.Main.UserControl_BaseInfor1.Label_jyts.Text)
         Assert.Equal("今日复盘交易次数:2", Forms.Main.UserControl_BaseInfor1.Label_B1.Text)
