@@ -123,9 +123,7 @@ Public Class KMAVOLMACD
                 ' first character, count as price rows; other lines are skipped. Field order is
                 ' date, open, high, low, close, volume.
                 If ss.Length > 5 Then
-                    Dim tmp As Boolean
-                    tmp = (ss(0).IndexOf("/") > 0) Or (ss(0).IndexOf("-") > 0)
-                    If tmp Then
+                    If (ss(0).IndexOf("/") > 0) Or (ss(0).IndexOf("-") > 0) Then
                         ' KID numbers accepted rows from 1 without gaps. Holding periods are later
                         ' measured as differences of KID.
                         klinfotemp.Add(New KLinfo With

@@ -174,7 +174,7 @@ Public Class Main
             Dim dt As DataTable = DataBaseClassLibrary.Oledbhelper.ExeAll("select beizhu,picurl from Account where username='" + Replace(username, "'", "''") + "'")
             If dt.Rows.Count > 0 Then
                 If Not IsDBNull(dt.Rows(0)(0)) Then
-                    Label1.Text = CType(dt.Rows(0)(0), String)
+                    Label1.Text = dt.Rows(0)(0)
                 End If
                 If Not IsDBNull(dt.Rows(0)(1)) Then
                     ' Only a path longer than one character is loaded as the avatar.
