@@ -1,7 +1,7 @@
 Imports DataBaseClassLibrary
 
 ''' <summary>
-''' The rules of the database layer that the jobs' SQL rests on, run against the copied database.
+''' The rules of the database layer that the program's SQL rests on, run against the copied database.
 ''' </summary>
 <Collection("program")>
 Public Class DatabaseTests
