@@ -284,12 +284,12 @@ namespace StockLibrary
                 double tempJ = 0;
                 // Must run before the RSV line because it fills MinPrice and MaxPrice on this bar.
                 GetMinMaxPrice(i + 1, N, KLStocklist);
+                // A window without range, such as a one-price bar, leaves RSV at 0 instead of
+                // dividing.
+                if (KLStocklist[i].MaxPrice != KLStocklist[i].MinPrice)
+                    tempRSV = (KLStocklist[i].ClosePrice - KLStocklist[i].MinPrice) / (KLStocklist[i].MaxPrice - KLStocklist[i].MinPrice) * 100;
                 if (KLStocklist[i].KID == 1)
                 {
-                    // A window without range, such as a one-price bar, leaves RSV at 0 instead of
-                    // dividing.
-                    if (KLStocklist[i].MaxPrice != KLStocklist[i].MinPrice)
-                        tempRSV = (KLStocklist[i].ClosePrice - KLStocklist[i].MinPrice) / (KLStocklist[i].MaxPrice - KLStocklist[i].MinPrice) * 100;
                     // For the first bar, K and D start equal to RSV, which makes J equal to RSV
                     // too.
                     tempK = (1 * tempRSV + 0) / 1;
@@ -298,8 +298,6 @@ namespace StockLibrary
                 }
                 else
                 {
-                    if (KLStocklist[i].MaxPrice != KLStocklist[i].MinPrice)
-                        tempRSV = (KLStocklist[i].ClosePrice - KLStocklist[i].MinPrice) / (KLStocklist[i].MaxPrice - KLStocklist[i].MinPrice) * 100;
                     // K smooths RSV with weight 1/M1, and D smooths K with weight 1/M2. With M1 =
                     // 3, RSV 80 and previous K 50: (80 + 2*50) / 3 = 60.
                     tempK = (1 * tempRSV + (M1-1) * KLStocklist[i - 1].Kvalue) / M1;
